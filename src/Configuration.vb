@@ -9,7 +9,8 @@ Public Class Configuration
         licKey
     End Enum
 
-    Public configPath As String = AppDomain.CurrentDomain.BaseDirectory
+    ' The program's folder, ending in a separator.
+    Public configPath As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
     Private Const configFile As String = "pinkieConfig.xml"
     Private configDoc As New XmlDocument
 
