@@ -166,14 +166,14 @@ Public Class Subnet
     End Function
 
     ''' <summary>
-    ''' Finds the exponent i for which 2^i equals the block size, testing 1 to 30. If nothing
-    ''' matches, for example a block of 1, the loop ends and returns 31.
+    ''' Finds the exponent i for which 2^i equals the block size, testing 0 to 30, so a block of 1
+    ''' gives 0. A block of 2^31 matches none of them, and the loop ends and returns 31.
     ''' </summary>
     Private Function getHostBits(Optional ByVal blockSize As UInteger = 0) As Byte
         'determine how many bits are available to set as host bits. 
         If blockSize = 0 Then blockSize = Me._blockSize
 
-        Dim i As Byte = 1
+        Dim i As Byte = 0
         While i <= 30
             If Math.Pow(2, CDbl(i)) = blockSize Then
                 Exit While

@@ -20,6 +20,13 @@ Public Class SubnetTests
             calculate("172.20.3.4", "255.240.0.0"))
     End Sub
 
+    <Fact>
+    Public Sub SingleAddressMaskHasNoHostBits()
+        Assert.Contains("/32 0 0.0.0.0", calculate("10.0.0.5", "255.255.255.255"))
+        Assert.EndsWith("nnnnnnnn.nnnnnnnn.nnnnnnnn.nnnnnnnn", calculate("10.0.0.5", "255.255.255.255"))
+        Assert.Contains("/1 31", calculate("10.0.0.5", "128.0.0.0"))
+    End Sub
+
     <Theory>
     <InlineData("", "255.255.255.0")>
     <InlineData("10.0.x.1", "255.255.255.0")>
