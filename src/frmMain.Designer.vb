@@ -44,7 +44,7 @@ Partial Class frmMain
         Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelp})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
-        Me.mnuMain.Size = New System.Drawing.Size(384, 24)
+        Me.mnuMain.Size = New System.Drawing.Size(420, 24)
         Me.mnuMain.TabIndex = 0
         '
         'mnuHelp
@@ -99,7 +99,7 @@ Partial Class frmMain
         '
         'btnCalculate
         '
-        Me.btnCalculate.Location = New System.Drawing.Point(297, 60)
+        Me.btnCalculate.Location = New System.Drawing.Point(333, 60)
         Me.btnCalculate.Name = "btnCalculate"
         Me.btnCalculate.Size = New System.Drawing.Size(75, 23)
         Me.btnCalculate.TabIndex = 5
@@ -112,7 +112,7 @@ Partial Class frmMain
         Me.lvwResults.FullRowSelect = True
         Me.lvwResults.Location = New System.Drawing.Point(15, 95)
         Me.lvwResults.Name = "lvwResults"
-        Me.lvwResults.Size = New System.Drawing.Size(357, 250)
+        Me.lvwResults.Size = New System.Drawing.Size(393, 250)
         Me.lvwResults.TabIndex = 6
         Me.lvwResults.View = System.Windows.Forms.View.Details
         '
@@ -124,13 +124,13 @@ Partial Class frmMain
         'colValue
         '
         Me.colValue.Text = "Value"
-        Me.colValue.Width = 225
+        Me.colValue.Width = 260
         '
         'lblNews
         '
         Me.lblNews.Location = New System.Drawing.Point(12, 355)
         Me.lblNews.Name = "lblNews"
-        Me.lblNews.Size = New System.Drawing.Size(360, 40)
+        Me.lblNews.Size = New System.Drawing.Size(396, 40)
         Me.lblNews.TabIndex = 7
         '
         'frmMain
@@ -138,7 +138,7 @@ Partial Class frmMain
         Me.AcceptButton = Me.btnCalculate
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 404)
+        Me.ClientSize = New System.Drawing.Size(420, 404)
         Me.Controls.Add(Me.lblNews)
         Me.Controls.Add(Me.lvwResults)
         Me.Controls.Add(Me.btnCalculate)

@@ -34,6 +34,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
+        lvwResults.Items.Clear()
         Try
             ' Each octet of the address and mask must be a number from 0 to 255.
             For Each octet As String In (txtIpAddress.Text & "." & txtSubnetMask.Text).Split(".")
@@ -41,7 +42,6 @@ Public Class frmMain
             Next
 
             Dim details As New Subnet(txtIpAddress.Text, txtSubnetMask.Text)
-            lvwResults.Items.Clear()
             showDetail("Network ID", details.NetworkID)
             showDetail("Broadcast Address", details.BroadcastAddress)
             showDetail("First Host", details.FirstHost)
