@@ -65,7 +65,8 @@ Public Class Subnet
 
     Public ReadOnly Property FirstHost() As String
         Get
-            'first address is networkID + 1
+            'first address is networkID + 1, but a block of one or two addresses has none to skip
+            If Me._blockSize <= 2 Then Return Me._networkID
             Return Me.LongToIp(Me._intNetworkID + 1)
         End Get
     End Property
@@ -73,7 +74,8 @@ Public Class Subnet
 
     Public ReadOnly Property LastHost() As String
         Get
-            'last address is broadcast - 1
+            'last address is broadcast - 1, but a block of one or two addresses has none to skip
+            If Me._blockSize <= 2 Then Return Me._broadcastAddress
             Return Me.LongToIp(Me._intBroadcastAddress - 1)
         End Get
     End Property
@@ -166,15 +168,15 @@ Public Class Subnet
     End Function
 
     ''' <summary>
-    ''' Finds the exponent i for which 2^i equals the block size, testing 0 to 30, so a block of 1
-    ''' gives 0. A block of 2^31 matches none of them, and the loop ends and returns 31.
+    ''' Finds the exponent i for which 2^i equals the block size, testing 0 to 31, so a block of 1
+    ''' gives 0. A block of 2^32 matches none of them, and the loop ends and returns 32.
     ''' </summary>
-    Private Function getHostBits(Optional ByVal blockSize As UInteger = 0) As Byte
+    Private Function getHostBits(Optional ByVal blockSize As Long = 0) As Byte
         'determine how many bits are available to set as host bits. 
         If blockSize = 0 Then blockSize = Me._blockSize
 
         Dim i As Byte = 0
-        While i <= 30
+        While i <= 31
             If Math.Pow(2, CDbl(i)) = blockSize Then
                 Exit While
             End If
@@ -292,10 +294,10 @@ Public Class Subnet
             Dim IP As System.Net.IPAddress = System.Net.IPAddress.Parse(Expression)
 
             With IP
-                Return (Convert.ToInt32(.GetAddressBytes(3)) << 24 Or _
-                        Convert.ToInt32(.GetAddressBytes(2)) << 16 Or _
-                        Convert.ToInt32(.GetAddressBytes(1)) << 8 Or _
-                        Convert.ToInt32(.GetAddressBytes(0)))
+                Return (Convert.ToUInt64(.GetAddressBytes(0)) << 24 Or _
+                        Convert.ToUInt64(.GetAddressBytes(1)) << 16 Or _
+                        Convert.ToUInt64(.GetAddressBytes(2)) << 8 Or _
+                        Convert.ToUInt64(.GetAddressBytes(3)))
             End With
         Catch ex As Exception
 

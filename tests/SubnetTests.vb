@@ -23,9 +23,14 @@ Public Class SubnetTests
     <Fact>
     Public Sub SingleAddressMaskHasNoHostBits()
         Dim shown As String = calculate("10.0.0.5", "255.255.255.255")
-        Assert.Contains("/32 0 0.0.0.0", shown)
+        Assert.StartsWith("10.0.0.5 10.0.0.5 10.0.0.5 10.0.0.5 1 Class A /32 0 0.0.0.0", shown)
         Assert.EndsWith("nnnnnnnn.nnnnnnnn.nnnnnnnn.nnnnnnnn", shown)
         Assert.Contains("/1 31", calculate("10.0.0.5", "128.0.0.0"))
+    End Sub
+
+    <Fact>
+    Public Sub IPToIntegerGivesTheAddressInNetworkOrder()
+        Assert.Equal(3232235904UL, New Subnet("192.168.1.128", "255.255.255.0").IPToInteger("192.168.1.128"))
     End Sub
 
     <Theory>
