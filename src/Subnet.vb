@@ -177,7 +177,7 @@ Public Class Subnet
 
         Dim i As Byte = 0
         While i <= 31
-            If Math.Pow(2, CDbl(i)) = blockSize Then
+            If Math.Pow(2, i) = blockSize Then
                 Exit While
             End If
             i = i + 1
